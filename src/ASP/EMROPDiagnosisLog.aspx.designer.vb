@@ -275,7 +275,7 @@ Public Class emr_emropdiagnosislog_aspx
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Sub __BuildControl__control4(ByVal __ctrl As Control)
         Dim __parser As IParserAccessor = __ctrl
-        __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(0, 2324, True))
+        __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(0, 955, True))
     End Sub
 
     <System.Diagnostics.DebuggerNonUserCode()>
@@ -640,7 +640,7 @@ Public Class emr_emropdiagnosislog_aspx
     <System.Diagnostics.DebuggerNonUserCode()>
     Private Sub __BuildControl__control3(ByVal __ctrl As Control)
         Dim __parser As IParserAccessor = __ctrl
-        __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(2324, 888, True))
+        __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(955, 373, True))
         Dim patientIdLabel As HtmlGenericControl = __BuildControllblFortxtPatientID()
         __parser.AddParsedSubObject(patientIdLabel)
         __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                            "))
@@ -664,7 +664,7 @@ Public Class emr_emropdiagnosislog_aspx
         __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                            "))
         Dim clearButton As HtmlInputButton = __BuildControlbtnClear()
         __parser.AddParsedSubObject(clearButton)
-        __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(3212, 382, True))
+        __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(1328, 297, True))
         Dim patNoLabel As HtmlGenericControl = __BuildControllblpatNo()
         __parser.AddParsedSubObject(patNoLabel)
         __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "                " & vbCrLf & "                        "))
@@ -764,7 +764,7 @@ Public Class emr_emropdiagnosislog_aspx
         Me.InitializeCulture()
         Dim form As HtmlForm
         Dim __parser As IParserAccessor = __ctrl
-        __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(3594, 6268, True))
+        __parser.AddParsedSubObject(Me.CreateResourceBasedLiteralControl(1625, 817, True))
         form = __BuildControlform1()
         __parser.AddParsedSubObject(form)
         __parser.AddParsedSubObject(New LiteralControl(vbCrLf & "</body>" & vbCrLf & "</html>" & vbCrLf))

@@ -116,7 +116,22 @@
                     <div id="DivOPDiagLog" style="width: 100%;"  class="LGBorder LGShadow">
                         <asp:Repeater ID="RptrOPDiagLog" runat="server">               
                             <HeaderTemplate>
-                             
+                                <table style="width: 100%;">
+                                    <thead>
+                                        <tr>
+                                            <th>#</th>
+                                            <th>Patient ID</th>
+                                            <th>Patient Name</th>
+                                            <th>ICD Code</th>
+                                            <th>Description</th>
+                                            <th>Principal/Secondary</th>
+                                            <th>Provisional/Final</th>
+                                            <th>Edited On</th>
+                                            <th>Entered On</th>
+                                            <th>User</th>
+                                        </tr>
+                                    </thead>
+                                    <tbody>
                             </HeaderTemplate>
                             <ItemTemplate>
                                 <tr class="ClassPIdImmuno">
