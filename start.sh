@@ -11,7 +11,10 @@ if ! dpkg -s $packages >/dev/null 2>&1; then
 fi
 
 read -r version cluster _ < <(pg_lsclusters -h | head -n 1)
-pg_ctlcluster "$version" "$cluster" status >/dev/null || pg_ctlcluster "$version" "$cluster" start
+for _ in $(seq 30); do
+    pg_isready -q && break
+    pg_ctlcluster "$version" "$cluster" start || sleep 1
+done
 admin() { runuser -u postgres -- psql -qtAX -c "$1"; }
 [ "$(admin "SELECT 1 FROM pg_roles WHERE rolname = 'emr'")" = 1 ] || admin "CREATE ROLE emr LOGIN PASSWORD 'emr'"
 [ "$(admin "SELECT 1 FROM pg_database WHERE datname = 'emr'")" = 1 ] || admin "CREATE DATABASE emr OWNER emr"
