@@ -11,14 +11,19 @@ if ! dpkg -s $packages >/dev/null 2>&1; then
 fi
 
 read -r version cluster _ < <(pg_lsclusters -h | head -n 1)
-for _ in $(seq 30); do
-    pg_isready -q && break
-    pg_ctlcluster "$version" "$cluster" start || sleep 1
-done
 admin() { runuser -u postgres -- psql -qtAX -c "$1"; }
-[ "$(admin "SELECT 1 FROM pg_roles WHERE rolname = 'emr'")" = 1 ] || admin "CREATE ROLE emr LOGIN PASSWORD 'emr'"
-[ "$(admin "SELECT 1 FROM pg_database WHERE datname = 'emr'")" = 1 ] || admin "CREATE DATABASE emr OWNER emr"
-PGPASSWORD=emr psql -qX -v ON_ERROR_STOP=1 -h 127.0.0.1 -U emr -d emr -f src/App_Data/EMR.sql
+database() {
+    pg_isready -q || pg_ctlcluster "$version" "$cluster" start || return
+    [ "$(admin "SELECT 1 FROM pg_roles WHERE rolname = 'emr'")" = 1 ] || admin "CREATE ROLE emr LOGIN PASSWORD 'emr'" || return
+    [ "$(admin "SELECT 1 FROM pg_database WHERE datname = 'emr'")" = 1 ] || admin "CREATE DATABASE emr OWNER emr" || return
+    PGPASSWORD=emr psql -qX -v ON_ERROR_STOP=1 -h 127.0.0.1 -U emr -d emr -f src/App_Data/EMR.sql
+}
+# A server that is stopping as this starts (one left from before) is waited out and started again.
+for try in $(seq 30); do
+    database && break
+    [ "$try" -lt 30 ] || exit 1
+    sleep 1
+done
 
 dotnet build src/App.vbproj
 
