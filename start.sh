@@ -18,7 +18,9 @@ database() {
     [ "$(admin "SELECT 1 FROM pg_database WHERE datname = 'emr'")" = 1 ] || admin "CREATE DATABASE emr OWNER emr" || return
     PGPASSWORD=emr psql -qX -v ON_ERROR_STOP=1 -h 127.0.0.1 -U emr -d emr -f src/App_Data/EMR.sql
 }
-# A server that is stopping as this starts (one left from before) is waited out and started again.
+# The server is restarted so that it is this run's own, not one left from before that may be going away;
+# if it goes away all the same, it is waited out and started again.
+pg_ctlcluster "$version" "$cluster" restart || true
 for try in $(seq 30); do
     database && break
     [ "$try" -lt 30 ] || exit 1
