@@ -1,9 +1,5 @@
 Option Explicit On
 
-Imports System.Web.UI
-Imports System.Web.UI.HtmlControls
-Imports System.Web.UI.WebControls
-
 Namespace ASP
 Public Class emr_emropdiagnosislog_aspx
     Inherits Global.EMR_EMROPDiagnosisLog
